@@ -191,13 +191,13 @@ Public Class Form1
                     ' The first request of a session, and the first after an error reset, goes to
                     ' this fixed number. Bad credentials then fail here, before the requested
                     ' number is looked up. Its result is overwritten by the next request.
-                    result = client.DownloadString("https://api.pq-verein.de/status/010.066870")
+                    result = client.DownloadString(My.Settings.ServerAdresse & "010.066870")
                     ' Cleared only after the fixed request succeeded. If it throws, NoLicence
                     ' stays True and the handler below treats the error as invalid credentials.
                     NoLicence = False
                 End If
                 '=========================================================
-                result = client.DownloadString("https://api.pq-verein.de/status/" & PQNr)
+                result = client.DownloadString(My.Settings.ServerAdresse & PQNr)
 
                 '=========================================================
             Catch ex As Exception

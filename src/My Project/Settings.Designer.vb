@@ -133,6 +133,15 @@ Namespace My
                 Me("AGB") = value
             End Set
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://api.pq-verein.de/status/")> _
+        Public ReadOnly Property ServerAdresse() As String
+            Get
+                Return CType(Me("ServerAdresse"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -54,7 +54,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button_ListeLeeren_Click(sender As Object, e As EventArgs) Handles Button_ListeLeeren.Click
+    Private Sub Button_ListeLeeren_Click(sender As Object, e As EventArgs) Handles Button_ListeLeeren.Click, NeuToolStripMenuItem.Click
         '  Das Protokoll der Ergebnisse löschen
         List_PQUnternehmen.Items.Clear() ' Liste der Abfrageergebnisse leeren
 
@@ -134,7 +134,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button_ListeSpeichern.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button_ListeSpeichern.Click, SpeichernToolStripMenuItem.Click
         ' Abfrageliste in einer Textdatei speichern
 
         Dim zeile As String = Nothing
@@ -147,7 +147,7 @@ Public Class Form1
         For i = 0 To List_PQUnternehmen.Items.Count - 1
             ' Line breaks are removed from the status so each entry stays on one line as "number;
             ' status; date".
-            zeile = List_PQUnternehmen.Items(i).SubItems.Item(1).Text.Replace(vbNewLine, "")
+            zeile = List_PQUnternehmen.Items(i).SubItems.Item(1).Text.Replace(vbNewLine, "").Replace(vbLf, "")
             My.Computer.FileSystem.WriteAllText(SaveFileDialog.FileName, List_PQUnternehmen.Items.Item(i).SubItems(0).Text & "; " & zeile & "; " & List_PQUnternehmen.Items.Item(i).SubItems(2).Text & vbNewLine, True)
         Next
         My.Computer.FileSystem.WriteAllText(SaveFileDialog.FileName, "Rechtlicher Hinweis: Die Gültigkeit der Präqualifikation ergibt sich ausschließlich aus der Internetliste!" & vbNewLine, True)
@@ -285,7 +285,7 @@ Public Class Form1
             ' Row n is drawn at y = 155 + 20 + 15·(n−1), so the first row is at 175 and the third
             ' at 205.
             Graph.DrawString(el.subitems(0).text, Fo10, Brushes.Black, 100, 155 + f)
-            Graph.DrawString(el.SubItems(1).Text.Replace(vbCrLf, ""), Fo10, Brushes.Black, 200, 155 + f)
+            Graph.DrawString(el.SubItems(1).Text.Replace(vbCrLf, "").Replace(vbLf, ""), Fo10, Brushes.Black, 200, 155 + f)
             Graph.DrawString(el.SubItems(2).text, Fo10, Brushes.Black, 300, 155 + f)
             f = f + 15
         Next

@@ -19,7 +19,7 @@ Partial Class Form_Literatur
         Me.TextBedingungen.ReadOnly = True
         Me.TextBedingungen.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.TextBedingungen.Size = New System.Drawing.Size(460, 200)
-        Me.TextBedingungen.TabIndex = 0
+        Me.TextBedingungen.TabIndex = 1
         Me.TextBedingungen.Text = "Nutzungsbedingungen für die Online Abfrage" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
             "1. Die Daten werden nur zum Zwecke der Präqualifikation und nicht kommerziell genutzt." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
             "2. Es erfolgt keine Weitergabe der Daten an Dritte." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
@@ -31,7 +31,7 @@ Partial Class Form_Literatur
         Me.ButtonSchliessen.Location = New System.Drawing.Point(372, 222)
         Me.ButtonSchliessen.Name = "ButtonSchliessen"
         Me.ButtonSchliessen.Size = New System.Drawing.Size(100, 23)
-        Me.ButtonSchliessen.TabIndex = 1
+        Me.ButtonSchliessen.TabIndex = 0
         Me.ButtonSchliessen.Text = "Schließen"
         Me.ButtonSchliessen.UseVisualStyleBackColor = True
         '

@@ -116,7 +116,7 @@ Public Class SettingsTests
                                          Return editor IsNot Nothing
                                      End Function, 10000)
         Assert.Contains("verbindlich das Programm", IO.File.ReadAllText(editor(2)))
-        Diagnostics.Process.Start("pkill", "-f " & editor(2)).WaitForExit()
+        Diagnostics.Process.Start("pkill", "xmessage").WaitForExit()
         Assert.Empty(Mails)
     End Sub
 

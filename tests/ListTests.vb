@@ -2,8 +2,6 @@ Imports System.Diagnostics
 Imports System.Threading
 
 Public Class ListTests
-    Private ReadOnly ordner As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "pq-" & Guid.NewGuid.ToString("N"))).FullName
-
     Public Sub New()
         Run(AddressOf Start)
     End Sub
@@ -15,7 +13,7 @@ Public Class ListTests
     End Sub
 
     Private Function Datei(ByVal inhalt As String) As String
-        Dim pfad As String = IO.Path.Combine(ordner, Guid.NewGuid.ToString("N") & ".csv")
+        Dim pfad As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".csv")
         IO.File.WriteAllText(pfad, inhalt)
         Return pfad
     End Function
@@ -44,7 +42,7 @@ Public Class ListTests
 
     <Fact>
     Public Sub SaveWritesHeadingOneLineARowAndNotice()
-        Dim pfad As String = IO.Path.Combine(ordner, "liste.txt")
+        Dim pfad As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".txt")
         Run(Sub()
                 AddRows()
                 Form1.SpeichernToolStripMenuItem.PerformClick()

@@ -252,9 +252,11 @@ Public Class Form1
 
     Private Sub Button_print_Click(sender As Object, e As EventArgs) Handles Button_print.Click
         PrintDocument1.DocumentName = "Abfrageliste - Datum: " & DateTime.Now.ToShortDateString() & " " & DateTime.Now.ToLongTimeString
+        DruckZeile = 0
         PrintDocument1.Print()
     End Sub
 
+    Private DruckZeile As Integer   ' Anzahl der Zeilen, die schon auf früheren Seiten gedruckt sind
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim p As New Pen(Color.Black, 1)
         Dim PB As New Pen(Color.Black, 3)
@@ -281,16 +283,27 @@ Public Class Form1
         Graph.DrawString("Status-PQ", Fo9, Brushes.Black, 200, 155)  'den Rest in normaler Schrift
         Graph.DrawString("Datum", Fo9, Brushes.Black, 300, 155)  'den Rest in normaler Schrift
 
+        Dim n As Integer = 0
         For Each el In List_PQUnternehmen.Items
-            ' Row n is drawn at y = 155 + 20 + 15·(n−1), so the first row is at 175 and the third
-            ' at 205.
+            n = n + 1
+            If n <= DruckZeile Then Continue For   ' schon gedruckt
+            ' Row n of a page is drawn at y = 155 + 20 + 15·(n−1), so the first row is at 175 and
+            ' the third at 205. A row that would pass the bottom margin starts the next page.
+            If 155 + f + 15 > e.MarginBounds.Bottom Then
+                DruckZeile = n - 1
+                e.HasMorePages = True
+                Exit For
+            End If
             Graph.DrawString(el.subitems(0).text, Fo10, Brushes.Black, 100, 155 + f)
             Graph.DrawString(el.SubItems(1).Text.Replace(vbCrLf, "").Replace(vbLf, ""), Fo10, Brushes.Black, 200, 155 + f)
             Graph.DrawString(el.SubItems(2).text, Fo10, Brushes.Black, 300, 155 + f)
             f = f + 15
         Next
-        ' The notice goes just below the last row, or at 175 when the list is empty.
-        Graph.DrawString("Rechtlicher Hinweis: Die Gültigkeit der Präqualifikation ergibt sich ausschließlich aus der Internetliste!", Fo6, Brushes.Black, 100, 155 + f)
+        ' The notice goes on the last page just below the last row, or at 175 when the list is empty.
+        If Not e.HasMorePages Then Graph.DrawString("Rechtlicher Hinweis: Die Gültigkeit der Präqualifikation ergibt sich ausschließlich aus der Internetliste!", Fo6, Brushes.Black, 100, 155 + f)
+        For Each d As IDisposable In New IDisposable() {p, PB, Fo, Fo2, Fo3, Fo4, Fo5, Fo6, Fo7, Fo8, Fo9, Fo10}
+            d.Dispose()
+        Next
 
 
     End Sub

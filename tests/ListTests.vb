@@ -1,4 +1,5 @@
 Imports System.Diagnostics
+Imports System.Text.RegularExpressions
 Imports System.Threading
 
 Public Class ListTests
@@ -57,6 +58,11 @@ Public Class ListTests
         Dim vorher As Date = Date.Now
         Run(Sub()
                 AddRows()
+                For i As Integer = 1 To 100   ' more than fit on a page
+                    Form1.List_PQUnternehmen.Items.Add(New ListViewItem({"100." & i.ToString("000000"), "keine PQ gefunden", "14.12.2026 10:00:02"}))
+                Next
+                ' Mono draws a unit of 1/100 inch as 1 pt, so an A4 page ends at 841: keep the rows above it.
+                Form1.PrintDocument1.DefaultPageSettings.Margins.Bottom = 1169 - 741
                 Form1.Button_print.PerformClick()
             End Sub)
         Dim pdf As String = Nothing
@@ -69,7 +75,9 @@ Public Class ListTests
         Assert.Contains("Online Abfrageliste - Druckdatum: " & Date.Now.ToShortDateString, text)
         Assert.Matches("130\.003616 +true +14\.12\.2026 10:00:00", text)
         Assert.Matches("999\.999999 +keine PQ gefunden +14\.12\.2026 10:00:01", text)
-        Assert.Contains("Rechtlicher Hinweis", text)
+        Assert.Equal(101, Regex.Matches(text, "keine PQ gefunden").Count)
+        Assert.Equal(1, Regex.Matches(text, "Rechtlicher Hinweis").Count)
+        Assert.True(text.IndexOf("Rechtlicher Hinweis") > text.IndexOf("100.000100"))
     End Sub
 
     <Fact>

@@ -70,7 +70,7 @@ Public Class Form1
 
             Try
 
-                ' If the read fails, nothing is shown and ListDatei keeps its previous content.
+                ' If the read fails, a message says so and ListDatei keeps its previous content.
                 datei = My.Computer.FileSystem.ReadAllText(OpenFileRead.FileName)  ' Ok, dateiname in variable Speichern
 
                 ' The first separator found decides the split: comma, then semicolon, then CR. A
@@ -92,9 +92,9 @@ Public Class Form1
                 End If
 
 
-                OpenFileRead.InitialDirectory = OpenFileRead.FileName.Substring(0, OpenFileRead.FileName.LastIndexOf("\"))
-            Catch
-
+                OpenFileRead.InitialDirectory = System.IO.Path.GetDirectoryName(OpenFileRead.FileName)
+            Catch ex As Exception
+                MsgBox("Die Datei konnte nicht gelesen werden!" & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, Application.ProductName)
             End Try
 
         End If

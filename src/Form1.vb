@@ -201,15 +201,15 @@ Public Class Form1
 
                 '=========================================================
             Catch ex As Exception
-                ' Status codes are found by searching the exception text. A 404 counts as "not
+                ' Status codes are found by searching the exception message. A 404 counts as "not
                 ' found" only once the fixed request has passed.
-                If ex.ToString.Contains("404") And NoLicence = False Then   ' PQNummer nicht gefunden (Auf dem Server nicht vorhanden)
+                If ex.Message.Contains("404") And NoLicence = False Then   ' PQNummer nicht gefunden (Auf dem Server nicht vorhanden)
                     ' A number the server does not know still gets a row, stamped with the local
                     ' time of the query.
                     Dim lvi As New ListViewItem(New String() {PQNr, "keine PQ gefunden", DateTime.Now.ToString()})   ' Add data row to listview
                     List_PQUnternehmen.Items.Add(lvi)
                 Else
-                    If ex.ToString.Contains("429") And NoLicence = False Then   ' Error 429
+                    If ex.Message.Contains("429") And NoLicence = False Then   ' Error 429
                         MsgBox("Zu viele Daten!" & vbNewLine &
                                "Bitte reduzieren Sie die Datenmenge auf 115 Einträge je Datei.", MsgBoxStyle.Information _
                                , Application.ProductName)

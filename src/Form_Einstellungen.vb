@@ -95,6 +95,7 @@ Public Class Form_Einstellungen
             Else
                 ' save tempfile and open it
                 Dim filename As String = System.IO.Path.GetTempFileName() & ".txt"
+                System.IO.File.Move(filename.Remove(filename.Length - 4), filename)   ' the empty temp file becomes the text file
                 System.IO.File.WriteAllText(filename, mailText)
                 System.Diagnostics.Process.Start("notepad.exe", filename)
 
@@ -216,6 +217,7 @@ Public Class Form_Einstellungen
                 Else
                     ' save tempfile and open it
                     Dim filename As String = System.IO.Path.GetTempFileName() & ".txt"
+                    System.IO.File.Move(filename.Remove(filename.Length - 4), filename)   ' the empty temp file becomes the text file
                     System.IO.File.WriteAllText(filename, mailText)
                     System.Diagnostics.Process.Start("notepad.exe", filename)
 

@@ -283,14 +283,10 @@ Public Class Form1
         Graph.DrawString("Status-PQ", Fo9, Brushes.Black, 200, 155)  'den Rest in normaler Schrift
         Graph.DrawString("Datum", Fo9, Brushes.Black, 300, 155)  'den Rest in normaler Schrift
 
-        Dim n As Integer = 0
-        For Each el In List_PQUnternehmen.Items
-            n = n + 1
-            If n <= DruckZeile Then Continue For   ' schon gedruckt
+        For Each el In List_PQUnternehmen.Items.Cast(Of ListViewItem).Skip(DruckZeile)   ' ohne die schon gedruckten
             ' Row n of a page is drawn at y = 155 + 20 + 15·(n−1), so the first row is at 175 and
             ' the third at 205. A row that would pass the bottom margin starts the next page.
             If 155 + f + 15 > e.MarginBounds.Bottom Then
-                DruckZeile = n - 1
                 e.HasMorePages = True
                 Exit For
             End If
@@ -298,6 +294,7 @@ Public Class Form1
             Graph.DrawString(el.SubItems(1).Text.Replace(vbCrLf, "").Replace(vbLf, ""), Fo10, Brushes.Black, 200, 155 + f)
             Graph.DrawString(el.SubItems(2).text, Fo10, Brushes.Black, 300, 155 + f)
             f = f + 15
+            DruckZeile = DruckZeile + 1
         Next
         ' The notice goes on the last page just below the last row, or at 175 when the list is empty.
         If Not e.HasMorePages Then Graph.DrawString("Rechtlicher Hinweis: Die Gültigkeit der Präqualifikation ergibt sich ausschließlich aus der Internetliste!", Fo6, Brushes.Black, 100, 155 + f)

@@ -151,8 +151,8 @@ Public Class Form_Einstellungen
                 PQPW.Text = ""
                 My.Settings.Save()
             Else
-                ' Saved before the fields at 576 are copied. If the username box is empty, "" is
-                ' saved, and the e-mail copy then fills the box as a suggestion.
+                ' Saved before TextEmail and TextBox2 are copied below. If the username box is empty,
+                ' "" is saved, and the e-mail copy then fills the box as a suggestion.
                 My.Settings.PasswortLizenz = TextPW.Text.Trim
                 My.Settings.Passwort = PQPW.Text.Trim
 
@@ -170,7 +170,7 @@ Public Class Form_Einstellungen
                  "Online Abfrage des Amtlichen Verzeichnisses RALNOLIO-VOB beginnen.", MsgBoxStyle.Information, Application.ProductName)
                 GroupBox1.Enabled = True
 
-                ' These read-only copies are what the credentials request at 486 requires.
+                ' These read-only copies are what the credentials request (Senden) requires.
                 TextEmail.Text = TextBox1.Text
                 TextBox2.Text = TextBox7.Text
                 init.Registered = True
@@ -187,8 +187,8 @@ Public Class Form_Einstellungen
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Lizenz.Click
         If TextBox1.Text.Contains("@") Then
             Dim antwort As MsgBoxResult
-            ' Here No and Cancel both abort the order. At 604 they instead open the text in
-            ' Notepad.
+            ' Here No and Cancel both abort the order. At the next question they instead open the
+            ' text in Notepad.
             antwort = MsgBox("Wollen Sie wirklich die Software zum Preis von 29,00€ bestellen?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, Application.ProductName)
             If antwort = MsgBoxResult.Yes Then
 

@@ -134,7 +134,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button_ListeSpeichern.Click, SpeichernToolStripMenuItem.Click
+    Private Sub Button_ListeSpeichern_Click(sender As Object, e As EventArgs) Handles Button_ListeSpeichern.Click, SpeichernToolStripMenuItem.Click
         ' Abfrageliste in einer Textdatei speichern
 
         Dim zeile As String = Nothing

@@ -184,7 +184,7 @@ Public Class Form_Einstellungen
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Lizenz.Click
+    Private Sub Button_Lizenz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Lizenz.Click
         If TextBox1.Text.Contains("@") Then
             Dim antwort As MsgBoxResult
             ' Here No and Cancel both abort the order. At the next question they instead open the

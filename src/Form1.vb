@@ -258,16 +258,8 @@ Public Class Form1
 
     Private DruckZeile As Integer   ' Anzahl der Zeilen, die schon auf früheren Seiten gedruckt sind
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim p As New Pen(Color.Black, 1)
-        Dim PB As New Pen(Color.Black, 3)
-        Dim Fo As New Font("Arial", 12)
-        Dim Fo2 As New Font("Arial", 14, FontStyle.Bold)
-        Dim Fo3 As New Font("Arial", 10)
         Dim Fo4 As New Font("Arial", 10, FontStyle.Bold)
-        Dim Fo5 As New Font("Arial", 6, FontStyle.Underline)
         Dim Fo6 As New Font("Arial", 6, FontStyle.Regular)
-        Dim Fo7 As New Font("Arial", 12, FontStyle.Bold)
-        Dim Fo8 As New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
         Dim Fo9 As New Font("Arial", 8, FontStyle.Underline)
         Dim Fo10 As New Font("Arial", 8, FontStyle.Regular)
         Dim Graph As Graphics = e.Graphics
@@ -298,7 +290,7 @@ Public Class Form1
         Next
         ' The notice goes on the last page just below the last row, or at 175 when the list is empty.
         If Not e.HasMorePages Then Graph.DrawString("Rechtlicher Hinweis: Die Gültigkeit der Präqualifikation ergibt sich ausschließlich aus der Internetliste!", Fo6, Brushes.Black, 100, 155 + f)
-        For Each d As IDisposable In New IDisposable() {p, PB, Fo, Fo2, Fo3, Fo4, Fo5, Fo6, Fo7, Fo8, Fo9, Fo10}
+        For Each d As IDisposable In New IDisposable() {Fo4, Fo6, Fo9, Fo10}
             d.Dispose()
         Next
 

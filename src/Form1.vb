@@ -230,9 +230,9 @@ Public Class Form1
             End Try
             If result <> String.Empty Then
 
-                Dim json As Object = JObject.Parse(result)
+                Dim json As JObject = JObject.Parse(result)
 
-                For jsonINT As Object = 0 To json.Count - 1                       'Schleife durch die Daten Anzahl wird ermittelt
+                For jsonINT As Integer = 0 To json.Count - 1                       'Schleife durch die Daten Anzahl wird ermittelt
                     jsonDaten = json.First.ToString.Split(Chr(34))      ' Teile aufnehmen, Trennzeichen Anfuehrungszeichen
                     ' Splitting on double quotes makes each piece's index depend on the exact
                     ' layout of the server's first property. Any change in key order or spacing
